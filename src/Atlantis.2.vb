@@ -3,6 +3,143 @@ Partial Public Class Atlantis
     Inherits Form
 
     ''' <summary>
+    ''' Writes the English program and data over the game folder, in the same order as
+    ''' French_Installation.
+    ''' </summary>
+    Private Sub English_Installation()
+        File.WriteAllBytes(gamedir & "MAIN.EXE", AtlantisEnglish.ATLANTIS_EXE)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI001.CON", AtlantisEnglish.CHAPI001)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI002.CON", AtlantisEnglish.CHAPI002)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI003.CON", AtlantisEnglish.CHAPI003)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI004.CON", AtlantisEnglish.CHAPI004)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI005.CON", AtlantisEnglish.CHAPI005)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI006.CON", AtlantisEnglish.CHAPI006)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI007.CON", AtlantisEnglish.CHAPI007)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI008.CON", AtlantisEnglish.CHAPI008)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI009.CON", AtlantisEnglish.CHAPI009)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI010.CON", AtlantisEnglish.CHAPI010)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI011.CON", AtlantisEnglish.CHAPI011)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI012.CON", AtlantisEnglish.CHAPI012)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI013.CON", AtlantisEnglish.CHAPI013)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI014.CON", AtlantisEnglish.CHAPI014)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI015.CON", AtlantisEnglish.CHAPI015)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI016.CON", AtlantisEnglish.CHAPI016)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI017.CON", AtlantisEnglish.CHAPI017)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI018.CON", AtlantisEnglish.CHAPI018)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI019.CON", AtlantisEnglish.CHAPI019)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI021.CON", AtlantisEnglish.CHAPI021)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI022.CON", AtlantisEnglish.CHAPI022)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI023.CON", AtlantisEnglish.CHAPI023)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI024.CON", AtlantisEnglish.CHAPI024)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI025.CON", AtlantisEnglish.CHAPI025)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI026.CON", AtlantisEnglish.CHAPI026)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI027.CON", AtlantisEnglish.CHAPI027)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI028.CON", AtlantisEnglish.CHAPI028)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI029.CON", AtlantisEnglish.CHAPI029)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI030.CON", AtlantisEnglish.CHAPI030)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI032.CON", AtlantisEnglish.CHAPI032)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI033.CON", AtlantisEnglish.CHAPI033)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI034.CON", AtlantisEnglish.CHAPI034)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI035.CON", AtlantisEnglish.CHAPI035)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI036.CON", AtlantisEnglish.CHAPI036)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI037.CON", AtlantisEnglish.CHAPI037)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI038.CON", AtlantisEnglish.CHAPI038)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI039.CON", AtlantisEnglish.CHAPI039)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI040.CON", AtlantisEnglish.CHAPI040)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI041.CON", AtlantisEnglish.CHAPI041)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI042.CON", AtlantisEnglish.CHAPI042)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI043.CON", AtlantisEnglish.CHAPI043)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI044.CON", AtlantisEnglish.CHAPI044)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI045.CON", AtlantisEnglish.CHAPI045)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI046.CON", AtlantisEnglish.CHAPI046)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI047.CON", AtlantisEnglish.CHAPI047)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI048.CON", AtlantisEnglish.CHAPI048)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI049.CON", AtlantisEnglish.CHAPI049)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI050.CON", AtlantisEnglish.CHAPI050)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI051.CON", AtlantisEnglish.CHAPI051)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI052.CON", AtlantisEnglish.CHAPI052)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI053.CON", AtlantisEnglish.CHAPI053)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI054.CON", AtlantisEnglish.CHAPI054)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI055.CON", AtlantisEnglish.CHAPI055)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI056.CON", AtlantisEnglish.CHAPI056)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI057.CON", AtlantisEnglish.CHAPI057)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI058.CON", AtlantisEnglish.CHAPI058)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI059.CON", AtlantisEnglish.CHAPI059)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI060.CON", AtlantisEnglish.CHAPI060)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI061.CON", AtlantisEnglish.CHAPI061)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI062.CON", AtlantisEnglish.CHAPI062)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI063.CON", AtlantisEnglish.CHAPI063)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI064.CON", AtlantisEnglish.CHAPI064)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI065.CON", AtlantisEnglish.CHAPI065)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI066.CON", AtlantisEnglish.CHAPI066)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI067.CON", AtlantisEnglish.CHAPI067)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI068.CON", AtlantisEnglish.CHAPI068)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI069.CON", AtlantisEnglish.CHAPI069)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI072.CON", AtlantisEnglish.CHAPI072)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI073.CON", AtlantisEnglish.CHAPI073)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI074.CON", AtlantisEnglish.CHAPI074)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI075.CON", AtlantisEnglish.CHAPI075)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI076.CON", AtlantisEnglish.CHAPI076)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI077.CON", AtlantisEnglish.CHAPI077)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI078.CON", AtlantisEnglish.CHAPI078)
+        File.WriteAllBytes(gamedir & "SCENAR\CHAPI079.CON", AtlantisEnglish.CHAPI079)
+        ProgressText.Text = "Updating... 25%"
+        If Played0.Checked = True Then
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI020.CON", AtlantisEnglish.CHAPI020)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI031.CON", AtlantisEnglish.CHAPI031)
+        Else
+            If Played1.Checked = True Then
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI020.CON", AtlantisEnglish.CHAPI020_BIS)
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI031.CON", AtlantisEnglish.CHAPI031_BIS)
+            Else
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI020.CON", AtlantisEnglish.CHAPI020)
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI031.CON", AtlantisEnglish.CHAPI031)
+            End If
+        End If
+        ProgressText.Text = "Updating... 40%"
+        If MuriaMusic.Checked = True Then
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI070.CON", AtlantisEnglish.CHAPI070_BIS)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI071.CON", AtlantisEnglish.CHAPI071_BIS)
+            File.WriteAllBytes(gamedir & "WAV\CINE147.APC", Muria.CINE147)
+        Else
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI070.CON", AtlantisEnglish.CHAPI070)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI071.CON", AtlantisEnglish.CHAPI071)
+            File.WriteAllBytes(gamedir & "WAV\CINE147.APC", Muria.CINE147)
+        End If
+        File.WriteAllBytes(gamedir & "WAV\CINEM173.APC", AtlantisFix.CINEM173)
+        File.WriteAllBytes(gamedir & "IMAGES\PREINTRO.TGA", AtlantisFix.PREINTRO)
+        ProgressText.Text = "Updating... 70%"
+        If VisitMode.Checked = True Then
+            File.Delete(gamedir & "WAM\INTER.WAM")
+            File.WriteAllBytes(gamedir & "WAM\INTER.WAM", INTER)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI080.CON", AtlantisEnglish.CHAPI080_BIS)
+            If MuriaMusic.Checked = True Then
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI081.CON", CHAPI081_BIS)
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI083.CON", CHAPI083_BIS)
+            Else
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI081.CON", CHAPI081)
+                File.WriteAllBytes(gamedir & "SCENAR\CHAPI083.CON", CHAPI083)
+            End If
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI082.CON", CHAPI082)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI084.CON", CHAPI084)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI085.CON", CHAPI085)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI086.CON", CHAPI086)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI087.CON", CHAPI087)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI088.CON", CHAPI088)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI089.CON", CHAPI089)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI090.CON", CHAPI090)
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI091.CON", CHAPI091)
+            File.WriteAllBytes(gamedir & "SPRLIST\EPI.TXT", AtlantisEnglish.EPI_BIS)
+            File.WriteAllBytes(gamedir & "SPRLIST\CREDITS.TXT", AtlantisEnglish.CREDITS_BIS)
+        Else
+            File.WriteAllBytes(gamedir & "SCENAR\CHAPI080.CON", AtlantisEnglish.CHAPI080)
+            File.WriteAllBytes(gamedir & "SPRLIST\EPI.TXT", AtlantisEnglish.EPI)
+            File.WriteAllBytes(gamedir & "SPRLIST\CREDITS.TXT", AtlantisEnglish.CREDITS)
+        End If
+        File.WriteAllBytes(gamedir & "SPRLIST\SELEMENU.TXT", AtlantisEnglish.SELEMENU)
+    End Sub
+
+    ''' <summary>
     ''' Writes the French program and data over the game folder in a fixed order. Any exception
     ''' stops the sequence, and files already written stay replaced. Each File.WriteAllBytes
     ''' overwrites an existing file completely.

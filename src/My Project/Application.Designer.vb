@@ -1,0 +1,10 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.AtlantisExtendedCut.Atlantis
+        End Sub
+    End Class
+End Namespace
