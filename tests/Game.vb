@@ -45,9 +45,9 @@ Friend Class Game
         Return texts
     End Function
 
-    ''' <summary>Chooses the folder in the game folder dialog.</summary>
-    Public Function ChooseFolder(Optional chosen As String = Nothing) As List(Of String)
-        Form.GameFolderDialog.SelectedPath = If(chosen, Folder)
+    ''' <summary>Chooses the copied game folder in the folder dialog.</summary>
+    Public Function ChooseFolder() As List(Of String)
+        Form.GameFolderDialog.SelectedPath = Folder
         Return Click(Form.Change)
     End Function
 
