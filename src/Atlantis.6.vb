@@ -195,7 +195,7 @@ Partial Public Class Atlantis
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cryo\Atlantis\Language", "Title", "The Lost Tales")
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cryo\Atlantis\Language", "Width", "Width")
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cryo\Atlantis\Language", "Windowed", "Windowed")
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cryo\Atlantis\Language", "WindowedFull", "Windowed FullScreen")
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Cryo\Atlantis\Language", "WindowedFull", "Windowed Full Screen")
         End If
     End Sub
 #End Region

@@ -61,6 +61,7 @@ Public Class InstallTests
                 Next
                 Assert.Equal(language & ".SELEMENU", game.Text("SPRLIST\SELEMENU.TXT"))
                 Assert.Equal(starts(Math.Max(index, 0)), Registry.GetValue(LanguageKey, "Start", Nothing))
+                If index <= 0 Then Assert.Equal("Windowed Full Screen", Registry.GetValue(LanguageKey, "WindowedFull", Nothing))
                 Assert.Equal("AtlantisLauncher.ATLANTIS_EXE", game.Text("ATLANTIS.EXE"))
                 Assert.Equal("AtlantisFix.DDRAW", game.Text("DDRAW.DLL"))
                 Assert.Equal("AtlantisFix.CRYO_CFG", game.Text("CRYO.CFG"))
