@@ -3,11 +3,6 @@ Imports System.IO
 Partial Public Class Atlantis
     Inherits System.Windows.Forms.Form
 
-
-    '2.01 REWORK
-    '2.01 REWORK
-
-
     ''' <summary>
     ''' Overwrites the game files in place, with no backup and no exception handling. If one write
     ''' fails, every file written before it stays replaced and the rest stay old. The method sets
